@@ -95,7 +95,7 @@ Module Common
 
             Data = ModName
             Select Case ModelType
-                Case Model.Undefined
+                Case Model.HLS300
                     Data = ModName
                 Case Model.HLS300_S01
                     Data = "HLS300-S01"

@@ -153,13 +153,13 @@ Module Main_Work
                         FrmMain.HLS300AToolStripMenuItem.Checked = False
                         FrmMain.Label2.Text = "HLS300"
                         FrmMain.Text = "HLS300 " & "V" & Application.ProductVersion
-                    Case Model.HLS300S01
+                    Case Model.HLS300_S01
                         FrmMain.HLS300ToolStripMenuItem.Checked = False
                         FrmMain.HLS300S0102ToolStripMenuItem.Checked = True
                         FrmMain.HLS300AToolStripMenuItem.Checked = False
                         FrmMain.Label2.Text = "HLS300-S01"
                         FrmMain.Text = "HLS300-S01" & " " & "V" & Application.ProductVersion
-                    Case Model.HLS300S02
+                    Case Model.HLS300_S02
                         FrmMain.HLS300ToolStripMenuItem.Checked = False
                         FrmMain.HLS300S0102ToolStripMenuItem.Checked = True
                         FrmMain.HLS300AToolStripMenuItem.Checked = False

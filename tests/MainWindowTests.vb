@@ -1,0 +1,51 @@
+Public Class MainWindowTests
+    <Fact>
+    Public Sub StartsWithTheAddressListAndSaysTheLinkIsDown()
+        UI.Run(Sub()
+                   MainWindow.Open()
+                   Dim Box As ToolStripComboBox = Window.ModAddrToolStripComboBox
+                   Assert.Equal(254, Box.Items.Count)
+                   Assert.Equal(1, CInt(Box.Items(0)))
+                   Assert.Equal(254, CInt(Box.Items(253)))
+                   Com_Err = True
+                   MainWindow.Poll(500)
+                   Assert.Equal(Info(info_Text.未连接), Window.StateToolStripStatusLabel.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TreeShowsAPageWithIndataConfigAndStoresItsEditsWhenLeft()
+        UI.Run(Sub()
+                   MainWindow.Open()
+                   Window.TreeView1.SelectedNode = Window.TreeView1.Nodes(1)
+                   IndataConfig(0) = 7
+                   Window.TreeView1.SelectedNode = Window.TreeView1.Nodes(0)
+                   Dim Page As Frm_Timers = fr
+                   Assert.Same(Window.PanelPage, Page.Parent)
+                   Assert.Equal(7L, Page.EditConfig_1.CValue)
+                   Page.EditConfig_1.CValue = 9
+                   Window.TreeView1.SelectedNode = Window.TreeView1.Nodes(2)
+                   Assert.Equal(9US, IndataConfig(0))
+                   Assert.IsType(Of Frm_GenAC_Frequency)(fr)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub GetModelTakesOnlyAKnownModelFromAGoodPoll()
+        UI.Run(Sub()
+                   ReDim RealTimeData(86)
+                   ModelType = Model.HLS300
+                   ComData_Err = False
+                   RealTimeData(Monitor.控制器型号) = 3
+                   Window.getModel()
+                   Assert.Equal(Model.HLS300A, ModelType)
+                   RealTimeData(Monitor.控制器型号) = 4
+                   Window.getModel()
+                   Assert.Equal(Model.HLS300A, ModelType)
+                   ComData_Err = True
+                   RealTimeData(Monitor.控制器型号) = 1
+                   Window.getModel()
+                   Assert.Equal(Model.HLS300A, ModelType)
+               End Sub)
+    End Sub
+End Class
