@@ -737,12 +737,12 @@ RetryNum:
                 End If
             Loop
             ' Larger function-3 requests continue here. LLL advances both the start register and
-            ' the InData offset by 120.
-            If (DataLeng <= 120) Or (FunNum = 1) Or (FunNum = 5) Or (FunNum = 6) Then
+            ' the InData offset by one frame's length, ReadL.
+            If (DataLeng <= ReadL) Or (FunNum = 1) Or (FunNum = 5) Or (FunNum = 6) Then
                 Exit Do
             Else
-                LLL = LLL + 120
-                DataLeng = DataLeng - 120
+                LLL = LLL + ReadL
+                DataLeng = DataLeng - ReadL
                 ByteNum = 0
             End If
         Loop

@@ -65,6 +65,8 @@ Public Class FrmMain
     ''' </summary>
     Public Sub loadTree()
         Dim Zh As Boolean = (LanguageSoft = Language.简体中文)
+        ' Mono selects the next node as each is removed; none is selected first, so no page opens.
+        TreeView1.SelectedNode = Nothing
         TreeView1.Nodes.Clear()
         TreeView1.Nodes.Add(IIf(Zh, "定时器", "Timers")).Tag = GetType(Frm_Timers)
         TreeView1.Nodes.Add(IIf(Zh, "发电机电压", "AC Voltage")).Tag = GetType(Frm_GenAC_Volt)
@@ -76,6 +78,7 @@ Public Class FrmMain
             TreeView1.Nodes.Add(IIf(Zh, "负载", "Load")).Tag = GetType(Frm_Load)
             TreeView1.Nodes.Add(IIf(Zh, "功率均分", "Power Share")).Tag = IIf(ModelType = Model.HLS300A, GetType(Frm_Load300A), GetType(Frm_LoadA))
         End If
+        TreeView1.Nodes.Add(IIf(Zh, "校准", "Calibration")).Tag = GetType(Frm_CompanyJZ)
         TreeView1.SelectedNode = TreeView1.Nodes(0)
     End Sub
 
@@ -83,6 +86,7 @@ Public Class FrmMain
     ''' Closes the page shown, which stores its fields, and shows the node's page in the panel.
     ''' </summary>
     Private Sub TreeView1_AfterSelect(ByVal sender As System.Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles TreeView1.AfterSelect
+        If e.Node Is Nothing Then Exit Sub
         fr.Close()
         fr = Activator.CreateInstance(e.Node.Tag)
         fr.TopLevel = False
@@ -112,12 +116,18 @@ Public Class FrmMain
     End Sub
 
     Private Sub ComPortToolStripComboBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComPortToolStripComboBox.SelectedIndexChanged
-        ComPort = ComPortToolStripComboBox.Text
-        OpenCom()
+        If ComPortToolStripComboBox.SelectedIndex >= 0 Then SetPort()
     End Sub
 
-    Private Sub ComPortToolStripComboBox_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ComPortToolStripComboBox.KeyDown
-        If e.KeyCode = Keys.Enter Then
+    ''' <summary>
+    ''' A port name typed into the box is taken when the menu closes.
+    ''' </summary>
+    Private Sub ComToolStripMenuItem_DropDownClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComToolStripMenuItem.DropDownClosed
+        SetPort()
+    End Sub
+
+    Private Sub SetPort()
+        If ComPortToolStripComboBox.Text <> ComPort Then
             ComPort = ComPortToolStripComboBox.Text
             OpenCom()
         End If

@@ -176,6 +176,9 @@ Module Main_Work
                 ComCmd.RConfig = False
                 ReadWriteFlag = True
                 Set_fr_From()
+                ' The page is loaded; later Enabled changes store it again. Under Mono every modal
+                ' dialog toggles the page's Enabled, which would otherwise reload it over the edits.
+                ReadWriteFlag = False
                 MsgBox(Info(info_Text.读取配置完成), MsgBoxStyle.Information, Info(info_Text.提示))
             Case 4
                 If Not ComCmd.WConfig Then Exit Select

@@ -8,8 +8,8 @@ Public Class MainWindowTests
                    Assert.Equal(1, CInt(Box.Items(0)))
                    Assert.Equal(254, CInt(Box.Items(253)))
                    Com_Err = True
-                   MainWindow.Poll(500)
-                   Assert.Equal(Info(info_Text.未连接), Window.StateToolStripStatusLabel.Text)
+                   Window.StateToolStripStatusLabel.Text = ""
+                   MainWindow.PollUntil(Function() Window.StateToolStripStatusLabel.Text = Info(info_Text.未连接))
                End Sub)
     End Sub
 

@@ -3,14 +3,17 @@ Imports System.Threading
 
 ''' <summary>
 ''' Runs test bodies on one STA thread, as the program runs on its one UI thread (the forms' default
-''' instances are per thread), and answers the message boxes that a body raises.
+''' instances are per thread), and answers the message boxes and password prompts they raise.
 ''' </summary>
 Friend Module UI
     Private ReadOnly Work As New BlockingCollection(Of Action)
     Private ReadOnly Worker As Thread = StartWorker()
     ''' <summary>The texts of the message boxes answered, in order.</summary>
     Public ReadOnly Shown As New List(Of String)
-    Private Answers As New Queue(Of DialogResult)
+    ''' <summary>Replies by message text; any other box is answered No.</summary>
+    Public ReadOnly Replies As New Dictionary(Of String, DialogResult)
+    ''' <summary>What the InPW prompt is answered with.</summary>
+    Public Password As String
     Private WithEvents Watch As Windows.Forms.Timer
 
     Private Function StartWorker() As Thread
@@ -26,16 +29,12 @@ Friend Module UI
         Return T
     End Function
 
-    ''' <summary>
-    ''' Runs Body on the UI thread; each message box it shows is answered with the next of Replies
-    ''' (Cancel once they run out).
-    ''' </summary>
-    Public Sub Run(ByVal Body As Action, ByVal ParamArray Replies() As DialogResult)
+    Public Sub Run(ByVal Body As Action)
         Dim Err As Exception = Nothing
         Using Done As New ManualResetEventSlim
             Work.Add(Sub()
                          Shown.Clear()
-                         Answers = New Queue(Of DialogResult)(Replies)
+                         Replies.Clear()
                          Watch.Enabled = True
                          Try
                              Body()
@@ -53,11 +52,26 @@ Friend Module UI
     Private Sub Watch_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Watch.Tick
         For Each F As Form In Application.OpenForms
             If F.Modal AndAlso F.GetType.Name = "MessageBoxForm" Then
-                Shown.Add(CStr(F.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(F)))
-                F.DialogResult = If(Answers.Count > 0, Answers.Dequeue(), DialogResult.Cancel)
+                Dim Text As String = CStr(F.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(F))
+                Shown.Add(Text)
+                F.DialogResult = If(Replies.ContainsKey(Text), Replies(Text), DialogResult.No)
+                Exit For
+            ElseIf F.Modal AndAlso TypeOf F Is InPW Then
+                CType(F, InPW).TextBox1.Text = Password
+                CType(F, InPW).BtnOK.PerformClick()
                 Exit For
             End If
         Next
+    End Sub
+
+    ''' <summary>Pumps messages until Condition holds, or fails after Seconds.</summary>
+    Public Sub PumpUntil(ByVal Condition As Func(Of Boolean), Optional ByVal Seconds As Integer = 15)
+        Dim Until As Date = Now.AddSeconds(Seconds)
+        Do Until Condition()
+            If Now > Until Then Throw New TimeoutException("condition not reached")
+            Application.DoEvents()
+            Thread.Sleep(5)
+        Loop
     End Sub
 
     ''' <summary>Pumps messages for a while, as the program's idle loop does.</summary>
