@@ -130,6 +130,48 @@ Module Common
         End Try
     End Function
 #End Region
+#Region "打开文件"
+    '模块:Common
+    '说明:读入 SaveFile 保存的文件: 机型名, 版本, 各配置值
+    Public Function OpenFile(ByVal FileName As String) As Boolean
+        Dim Data As String = "", NewModel As Model
+        Dim Values(PY_Total - 1) As UInt16
+        Dim FileNum As Integer = FreeFile()
+        OpenFile = False
+        Try
+            FileOpen(FileNum, FileName, OpenMode.Input)
+            Input(FileNum, Data)
+            Select Case Data
+                Case ModName
+                    NewModel = Model.HLS300
+                Case "HLS300-S01"
+                    NewModel = Model.HLS300_S01
+                Case "HLS300-S02"
+                    NewModel = Model.HLS300_S02
+                Case "HLS300A"
+                    NewModel = Model.HLS300A
+                Case Else
+                    FileClose(FileNum)
+                    MsgBox(Info(info_Text.文件类型错误), MsgBoxStyle.Exclamation, Info(info_Text.错误))
+                    Exit Function
+            End Select
+            Input(FileNum, Data)
+            For i As Integer = 0 To PY_Total - 1
+                Input(FileNum, Data)
+                Values(i) = CUShort(Data)
+            Next
+            FileClose(FileNum)
+        Catch ex As Exception
+            ' A damaged or short file leaves ModelType and IndataConfig as they were.
+            FileClose(FileNum)
+            MsgBox(Info(info_Text.打开文件时出错), MsgBoxStyle.Exclamation, Info(info_Text.错误))
+            Exit Function
+        End Try
+        ModelType = NewModel
+        Values.CopyTo(IndataConfig, 0)
+        OpenFile = True
+    End Function
+#End Region
 #Region "获取信息 中英"
     '模块:Common
     '说明: 返回信息 中英

@@ -178,6 +178,7 @@ Partial Class FrmMain
         Me.MainMenuStrip = Me.MenuStrip1
         Me.Name = "FrmMain"
         Me.Text = "HLS300"
+        Me.WindowState = System.Windows.Forms.FormWindowState.Maximized
         Me.MenuStrip1.ResumeLayout(False)
         Me.MenuStrip1.PerformLayout()
         Me.StatusStrip1.ResumeLayout(False)

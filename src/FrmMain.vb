@@ -12,6 +12,7 @@ Public Class FrmMain
         ComPortToolStripComboBox.Items.AddRange(IO.Ports.SerialPort.GetPortNames())
         ComPortToolStripComboBox.Items.Add("USB")
         ComPortToolStripComboBox.Text = ComPort
+        ShowModel()
         loadTree()
         OpenCom()
         Timer1.Enabled = True
@@ -133,6 +134,73 @@ Public Class FrmMain
         End If
     End Sub
 
+    Private Sub OpenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenToolStripMenuItem.Click
+        If OpenFileDialog1.ShowDialog() = DialogResult.OK Then OpenHgm(OpenFileDialog1.FileName)
+    End Sub
+
+    ''' <summary>
+    ''' Opens a saved configuration and shows its model's pages with its values. The page shown
+    ''' stores its fields first, so that closing it later does not overwrite what the file holds.
+    ''' </summary>
+    Public Sub OpenHgm(ByVal FileName As String)
+        fr.Close()
+        OpenFile(FileName)
+        ShowModel()
+        loadTree()
+    End Sub
+
+    Private Sub SaveToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveToolStripMenuItem.Click
+        If SaveFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
+        If SaveFile(SaveFileDialog1.FileName) Then
+            MsgBox(Info(info_Text.文件保存成功), MsgBoxStyle.Information, Info(info_Text.提示))
+        Else
+            MsgBox(Info(info_Text.文件保存失败), MsgBoxStyle.Exclamation, Info(info_Text.提示))
+        End If
+    End Sub
+
+    Private Sub PrintToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintToolStripMenuItem.Click
+        PrintData()
+    End Sub
+
+    Private Sub HLS300ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HLS300ToolStripMenuItem.Click
+        SetModel(Model.HLS300)
+    End Sub
+
+    Private Sub HLS300S0102ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HLS300S0102ToolStripMenuItem.Click
+        SetModel(Model.HLS300_S01)
+    End Sub
+
+    Private Sub HLS300AToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HLS300AToolStripMenuItem.Click
+        SetModel(Model.HLS300A)
+    End Sub
+
+    ''' <summary>
+    ''' Takes the model's factory defaults and shows its pages.
+    ''' </summary>
+    Private Sub SetModel(ByVal NewModel As Model)
+        fr.Close()
+        ModelType = NewModel
+        ShowModel()
+        IndataConfig_Init()
+        InitConfig.CopyTo(IndataConfig, 0)
+        loadTree()
+    End Sub
+
+    Private Sub ChineseToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChineseToolStripMenuItem.Click
+        SetSoftLanguage(Language.简体中文, "zh-CN")
+    End Sub
+
+    Private Sub EnglishToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EnglishToolStripMenuItem.Click
+        SetSoftLanguage(Language.英文, "en-US")
+    End Sub
+
+    Private Sub SetSoftLanguage(ByVal Lang As Language, ByVal CultureName As String)
+        LanguageSoft = Lang
+        LanguageHelper.SetLanguage(CultureName, fr)
+        Linguister()
+        loadTree()
+    End Sub
+
     Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
         Close()
     End Sub
@@ -163,5 +231,7 @@ Public Class FrmMain
             LanguageToolStripMenuItem.Text = "Language"
             BtnCancel.Text = "Cancel"
         End If
+        ChineseToolStripMenuItem.Checked = (LanguageSoft = Language.简体中文)
+        EnglishToolStripMenuItem.Checked = Not ChineseToolStripMenuItem.Checked
     End Sub
 End Class

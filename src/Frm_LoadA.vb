@@ -72,7 +72,7 @@ Public Class Frm_LoadA
                 ' whole percent.
                 EditConfig_6.CValue = IIf(IndataConfig(53) > 50, IndataConfig(53) / 10, IndataConfig(53))
             End If
-            ' Below version 20 with working comms, indices 58 to 63, 72 and 75 to 77 are neither
+            ' Below version 20 with working comms, indices 58 to 63, 72, 75, 77 and 78 are neither
             ' read nor written by this form. They keep whatever the config already holds.
             If version >= 20 Or ComData_Err Or Com_Err Then
                 CheckBox5.Checked = IIf(IndataConfig(72) = 1, True, False)
@@ -83,8 +83,8 @@ Public Class Frm_LoadA
                 EditConfig_13.CValue = IndataConfig(62)
                 EditConfig_14.CValue = IndataConfig(63)
                 EditConfig_8.CValue = IndataConfig(75)
-                CheckBox2.Checked = IIf(IndataConfig(76) = 1, True, False)
-                EditConfig_7.CValue = IndataConfig(77)
+                CheckBox2.Checked = IIf(IndataConfig(77) = 1, True, False)
+                EditConfig_7.CValue = IndataConfig(78)
                 ' Setting Checked above raises CheckedChanged only when the value actually
                 ' changes, so the layout and enable state are applied here in both cases. The
                 ' labels and buttons are switched only in CheckedChanged.
@@ -134,8 +134,8 @@ Public Class Frm_LoadA
                 IndataConfig(62) = EditConfig_13.CValue
                 IndataConfig(63) = EditConfig_14.CValue
                 IndataConfig(75) = EditConfig_8.CValue
-                IndataConfig(76) = IIf(CheckBox2.Checked = True, 1, 0)
-                IndataConfig(77) = EditConfig_7.CValue
+                IndataConfig(77) = IIf(CheckBox2.Checked = True, 1, 0)
+                IndataConfig(78) = EditConfig_7.CValue
             End If
         Catch ex As Exception
             MsgBox(Me.Text + " - WriteValue() Error!", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "提示")

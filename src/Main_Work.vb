@@ -146,32 +146,7 @@ Module Main_Work
                     InitConfig(89) = 12
                 End If
 
-                Select Case ModelType
-                    Case Model.HLS300
-                        FrmMain.HLS300ToolStripMenuItem.Checked = True
-                        FrmMain.HLS300S0102ToolStripMenuItem.Checked = False
-                        FrmMain.HLS300AToolStripMenuItem.Checked = False
-                        FrmMain.Label2.Text = "HLS300"
-                        FrmMain.Text = "HLS300 " & "V" & Application.ProductVersion
-                    Case Model.HLS300_S01
-                        FrmMain.HLS300ToolStripMenuItem.Checked = False
-                        FrmMain.HLS300S0102ToolStripMenuItem.Checked = True
-                        FrmMain.HLS300AToolStripMenuItem.Checked = False
-                        FrmMain.Label2.Text = "HLS300-S01"
-                        FrmMain.Text = "HLS300-S01" & " " & "V" & Application.ProductVersion
-                    Case Model.HLS300_S02
-                        FrmMain.HLS300ToolStripMenuItem.Checked = False
-                        FrmMain.HLS300S0102ToolStripMenuItem.Checked = True
-                        FrmMain.HLS300AToolStripMenuItem.Checked = False
-                        FrmMain.Label2.Text = "HLS300-S02"
-                        FrmMain.Text = "HLS300-S02" & " " & "V" & Application.ProductVersion
-                    Case Model.HLS300A
-                        FrmMain.HLS300ToolStripMenuItem.Checked = False
-                        FrmMain.HLS300S0102ToolStripMenuItem.Checked = False
-                        FrmMain.HLS300AToolStripMenuItem.Checked = True
-                        FrmMain.Label2.Text = "HLS300A"
-                        FrmMain.Text = "HLS300A" & " " & "V" & Application.ProductVersion
-                End Select
+                ShowModel()
                 FrmMain.loadTree()
                 ComCmd.RConfig = False
                 ReadWriteFlag = True
@@ -268,6 +243,37 @@ Module Main_Work
 
             Case Else
                 WorkNum = 1
+        End Select
+    End Sub
+    ''' <summary>
+    ''' Shows ModelType in the model menu, FrmMain's Label2 and its title.
+    ''' </summary>
+    Public Sub ShowModel()
+        Select Case ModelType
+            Case Model.HLS300
+                FrmMain.HLS300ToolStripMenuItem.Checked = True
+                FrmMain.HLS300S0102ToolStripMenuItem.Checked = False
+                FrmMain.HLS300AToolStripMenuItem.Checked = False
+                FrmMain.Label2.Text = "HLS300"
+                FrmMain.Text = "HLS300 " & "V" & Application.ProductVersion
+            Case Model.HLS300_S01
+                FrmMain.HLS300ToolStripMenuItem.Checked = False
+                FrmMain.HLS300S0102ToolStripMenuItem.Checked = True
+                FrmMain.HLS300AToolStripMenuItem.Checked = False
+                FrmMain.Label2.Text = "HLS300-S01"
+                FrmMain.Text = "HLS300-S01" & " " & "V" & Application.ProductVersion
+            Case Model.HLS300_S02
+                FrmMain.HLS300ToolStripMenuItem.Checked = False
+                FrmMain.HLS300S0102ToolStripMenuItem.Checked = True
+                FrmMain.HLS300AToolStripMenuItem.Checked = False
+                FrmMain.Label2.Text = "HLS300-S02"
+                FrmMain.Text = "HLS300-S02" & " " & "V" & Application.ProductVersion
+            Case Model.HLS300A
+                FrmMain.HLS300ToolStripMenuItem.Checked = False
+                FrmMain.HLS300S0102ToolStripMenuItem.Checked = False
+                FrmMain.HLS300AToolStripMenuItem.Checked = True
+                FrmMain.Label2.Text = "HLS300A"
+                FrmMain.Text = "HLS300A" & " " & "V" & Application.ProductVersion
         End Select
     End Sub
 End Module

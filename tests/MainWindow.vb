@@ -13,7 +13,10 @@ Friend Module MainWindow
     ''' the polling itself.
     ''' </summary>
     Public Sub Open()
-        If Not Window.Visible Then Window.Show()
+        If Not Window.Visible Then
+            Window.Show()
+            UI.Shown.Clear()
+        End If
         Window.Timer1.Enabled = False
     End Sub
 

@@ -56,6 +56,10 @@ Friend Module UI
                 Shown.Add(Text)
                 F.DialogResult = If(Replies.ContainsKey(Text), Replies(Text), DialogResult.No)
                 Exit For
+            ElseIf F.Modal AndAlso TypeOf F Is PrintPreviewDialog Then
+                Shown.Add(F.GetType.Name)
+                F.Close()
+                Exit For
             ElseIf F.Modal AndAlso TypeOf F Is InPW Then
                 CType(F, InPW).TextBox1.Text = Password
                 CType(F, InPW).BtnOK.PerformClick()
