@@ -30,9 +30,9 @@ Partial Class EditConfig_
         '
         'LblName
         '
-        Me.LblName.Location = New System.Drawing.Point(0, 8)
+        Me.LblName.Location = New System.Drawing.Point(0, 7)
         Me.LblName.Name = "LblName"
-        Me.LblName.Size = New System.Drawing.Size(165, 15)
+        Me.LblName.Size = New System.Drawing.Size(165, 20)
         Me.LblName.TabIndex = 0
         '
         'TrackBar1

@@ -10,7 +10,7 @@ Public Class Frm_CompanyJZ
     Private Sub Frm_CompanyJZ_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         For i As Integer = 0 To CompanyJZ.总数 - 1
             ' 65535 is kept back: it marks an entry that step 6 leaves alone.
-            Edits(i) = New EditConfig_ With {.CNumMax = 65534, .CTrackMax = 65534, .CRange = "(0-65534)", .CNumRightMove = 70, .CRangeRightMove = 10, .Location = New Point(10, 20 + i * 29), .Size = New Size(747, 29), .Margin = New Padding(0), .Enabled = False}
+            Edits(i) = New EditConfig_ With {.Font = New Font("宋体", 9.0!), .CNumMax = 65534, .CTrackMax = 65534, .CRange = "(0-65534)", .CNumRightMove = 70, .CRangeRightMove = 10, .Location = New Point(10, 20 + i * 29), .Size = New Size(747, 29), .Margin = New Padding(0), .Enabled = False}
             GroupBox1.Controls.Add(Edits(i))
         Next
         Linguister()

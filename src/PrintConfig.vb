@@ -11,6 +11,10 @@ Module PrintConfig
     Private printFont As Font
     Private streamToPrint As StreamReader
     Private PageNum As Int32
+    ''' <summary>
+    ''' Mono's preview dialog has a tool bar whose first button, print, does nothing there.
+    ''' </summary>
+    Private WithEvents PreviewBar As ToolBar
 
 
     ''' <summary>
@@ -284,6 +288,7 @@ Module PrintConfig
             ' A zoom of 1 shows the preview at 100%.
             PrintPreviewDialog1.PrintPreviewControl.Zoom = 1
             PrintPreviewDialog1.WindowState = FormWindowState.Maximized
+            If PreviewBar Is Nothing Then PreviewBar = PrintPreviewDialog1.Controls.OfType(Of ToolBar)().FirstOrDefault()
 
             PrintPreviewDialog1.ShowDialog()
 
@@ -293,6 +298,10 @@ Module PrintConfig
             '打印发生错误
             MsgBox(Info(info_Text.打印发生错误))
         End Try
+    End Sub
+
+    Private Sub PreviewBar_ButtonClick(ByVal sender As Object, ByVal e As ToolBarButtonClickEventArgs) Handles PreviewBar.ButtonClick
+        If e.Button Is PreviewBar.Buttons(0) Then PrintPreviewDialog1.Document.Print()
     End Sub
 
     '打印开始

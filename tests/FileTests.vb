@@ -56,12 +56,19 @@ Public Class FileTests
                    MainWindow.Open()
                    Window.HLS300AToolStripMenuItem.PerformClick()
                    Window.EnglishToolStripMenuItem.PerformClick()
+                   ' The stand-in printer (cups-pdf) puts each job into ~/PDF.
+                   Dim Printed As New DirectoryInfo(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF"))
+                   Dim Jobs As Integer = If(Printed.Exists, Printed.GetFiles().Length, 0)
                    Try
                        Window.PrintToolStripMenuItem.PerformClick()
                    Finally
                        Window.ChineseToolStripMenuItem.PerformClick()
                    End Try
                    Assert.Equal({"PrintPreviewDialog"}, UI.Shown.ToArray())
+                   UI.PumpUntil(Function()
+                                    Printed.Refresh()
+                                    Return Printed.Exists AndAlso Printed.GetFiles().Length > Jobs
+                                End Function)
                    Dim Lines() As String = File.ReadAllLines(Application.StartupPath & "\PrintConfigTemp.hgm")
                    Assert.Equal("--------------Module--------------", Lines(0))
                    Assert.Contains("Open Pulse Output=3s", Lines)

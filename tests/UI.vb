@@ -58,6 +58,10 @@ Friend Module UI
                 Exit For
             ElseIf F.Modal AndAlso TypeOf F Is PrintPreviewDialog Then
                 Shown.Add(F.GetType.Name)
+                ' Presses the print button on the preview's tool bar.
+                For Each Bar As ToolBar In F.Controls.OfType(Of ToolBar)()
+                    Bar.GetType.GetMethod("OnButtonClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Bar, {New ToolBarButtonClickEventArgs(Bar.Buttons(0))})
+                Next
                 F.Close()
                 Exit For
             ElseIf F.Modal AndAlso TypeOf F Is InPW Then
