@@ -301,7 +301,11 @@ Module PrintConfig
     End Sub
 
     Private Sub PreviewBar_ButtonClick(ByVal sender As Object, ByVal e As ToolBarButtonClickEventArgs) Handles PreviewBar.ButtonClick
-        If e.Button Is PreviewBar.Buttons(0) Then PrintPreviewDialog1.Document.Print()
+        If e.Button Is PreviewBar.Buttons(0) Then
+            ' The preview left its own controller on the document, which would render it again.
+            PrintPreviewDialog1.Document.PrintController = New StandardPrintController
+            PrintPreviewDialog1.Document.Print()
+        End If
     End Sub
 
     '打印开始
