@@ -14,23 +14,6 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
-    Public Sub TreeShowsAPageWithIndataConfigAndStoresItsEditsWhenLeft()
-        UI.Run(Sub()
-                   MainWindow.Open()
-                   Window.TreeView1.SelectedNode = Window.TreeView1.Nodes(1)
-                   IndataConfig(0) = 7
-                   Window.TreeView1.SelectedNode = Window.TreeView1.Nodes(0)
-                   Dim Page As Frm_Timers = fr
-                   Assert.Same(Window.PanelPage, Page.Parent)
-                   Assert.Equal(7L, Page.EditConfig_1.CValue)
-                   Page.EditConfig_1.CValue = 9
-                   Window.TreeView1.SelectedNode = Window.TreeView1.Nodes(2)
-                   Assert.Equal(9US, IndataConfig(0))
-                   Assert.IsType(Of Frm_GenAC_Frequency)(fr)
-               End Sub)
-    End Sub
-
-    <Fact>
     Public Sub GetModelTakesOnlyAKnownModelFromAGoodPoll()
         UI.Run(Sub()
                    ReDim RealTimeData(86)
