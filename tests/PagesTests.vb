@@ -14,6 +14,8 @@ Public Class PagesTests
     Public Sub EveryPageOfEveryModelShowsIndataConfigAndStoresItsEdits()
         UI.Run(Sub()
                    MainWindow.Open()
+                   ' From version 20 the power-share page edits all its fields.
+                   RealTimeData(Monitor.控制器软件版本) = 20
                    For Each Item As ToolStripMenuItem In {Window.HLS300ToolStripMenuItem, Window.HLS300S0102ToolStripMenuItem, Window.HLS300AToolStripMenuItem}
                        Item.PerformClick()
                        For Each Node As TreeNode In Window.TreeView1.Nodes
