@@ -102,6 +102,11 @@ Public Class ProtocolTests
                    Finally
                        CancelFlag = 1
                    End Try
+                   ' A write that fails asks Retry or Cancel; Cancel ends the writing.
+                   Com_Err = True
+                   UI.Shown.Clear()
+                   Assert.False(WriteConfig())
+                   Assert.Equal({Info(info_Text.写入数据失败)}, UI.Shown.ToArray())
                End Sub)
     End Sub
 
