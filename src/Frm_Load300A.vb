@@ -52,6 +52,7 @@ Public Class Frm_Load300A
             EditConfig_4.CValue = IndataConfig(50)
 
             EditConfig_5.CValue = IndataConfig(51)
+            CheckBox1.Checked = IIf(IndataConfig(52) = 1, True, 0)
 
             ' These settings are applied before CValue so the stored integer is read in tenths.
             ' For example, a stored 255 shows as 25.5%.
@@ -77,6 +78,7 @@ Public Class Frm_Load300A
             EditConfig_8.CValue = IndataConfig(75)
 
             EditConfig_22.CValue = IndataConfig(56)
+            CheckBox4.Checked = IIf(IndataConfig(57) = 1, True, 0)
 
             CheckBox3.Checked = IIf(IndataConfig(70) = 1, True, 0)
 
@@ -139,6 +141,7 @@ Public Class Frm_Load300A
             IndataConfig(49) = EditConfig_3.CValue
             IndataConfig(50) = EditConfig_4.CValue
             IndataConfig(51) = EditConfig_5.CValue
+            IndataConfig(52) = IIf(CheckBox1.Checked = True, 1, 0)
             IndataConfig(53) = EditConfig_6.CValue
 
             ' Checkboxes are stored as 1 or 0, the only values ReadValue treats as checked or
@@ -155,6 +158,7 @@ Public Class Frm_Load300A
             IndataConfig(78) = EditConfig_7.CValue
             IndataConfig(75) = EditConfig_8.CValue
             IndataConfig(56) = EditConfig_22.CValue
+            IndataConfig(57) = IIf(CheckBox4.Checked = True, 1, 0)
 
             IndataConfig(70) = IIf(CheckBox3.Checked = True, 1, 0)
             IndataConfig(71) = EditConfig_23.CValue

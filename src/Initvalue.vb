@@ -306,7 +306,7 @@ Module Initvalue
             GetName(PY_GenAC + Config_GenAC.发电额定电压) = "Rated Voltage"
             GetName(PY_GenAC + Config_GenAC.保留1) = "Reserve"
             GetName(PY_GenAC + Config_GenAC.电压互感器使能) = "PT Fitted"
-            GetName(PY_GenAC + Config_GenAC.电压互感器初级电压) = "PT Primary"""
+            GetName(PY_GenAC + Config_GenAC.电压互感器初级电压) = "PT Primary"
             GetName(PY_GenAC + Config_GenAC.电压互感器次级电压) = "PT Secondart"
             GetName(PY_GenAC + Config_GenAC.过压使能) = "Over Voltage Warn"
             GetName(PY_GenAC + Config_GenAC.过压阈值) = "Over Voltage Set Value"

@@ -34,6 +34,16 @@ Public Class PagesTests
                            Assert.Equal(Value + 1, CLng(IndataConfig(Slot)))
                        Next
                    Next
+                   ' The HLS300A page's 平均差频 (52) and 平均压差 (57) boxes.
+                   Window.TreeView1.SelectedNode = Window.TreeView1.Nodes(5)
+                   IndataConfig(52) = 1
+                   IndataConfig(57) = 0
+                   Dim Page As Frm_Load300A = MainWindow.ShowPage(Of Frm_Load300A)()
+                   Assert.Equal({True, False}, {Page.CheckBox1.Checked, Page.CheckBox4.Checked})
+                   Page.CheckBox1.Checked = False
+                   Page.CheckBox4.Checked = True
+                   Window.TreeView1.SelectedNode = Window.TreeView1.Nodes(5)
+                   Assert.Equal({0US, 1US}, {IndataConfig(52), IndataConfig(57)})
                End Sub)
     End Sub
 
