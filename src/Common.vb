@@ -583,7 +583,7 @@ RetryNum:
 
         FrmMain.StateToolStripProgressBar.Visible = False
         FrmMain.BtnCancel.Visible = False
-        WriteConfig = True
+        WriteConfig = (CancelFlag = 1)
     End Function
 #End Region
 #Region "读写数据"
@@ -930,7 +930,7 @@ Err:
     Public Sub SetLedMSC(ByVal N As UInt16, ByVal N1 As UInt16, ByRef Pic As PictureBox, Optional ByVal IsShow As Boolean = False)
         If BitState(BitData(N), N1) Then
             Pic.Visible = True
-            Pic.Image = My.Resources.Green_Ulight
+            Pic.Image = My.Resources.LED亮
         Else
             If IsShow Then
                 Pic.Image = My.Resources.Green_Ulight
@@ -985,6 +985,8 @@ Err:
             Com.DropDownWidth = MaxWidth
         Catch ex As Exception
             Com.DropDownWidth = MaxWidth
+        Finally
+            DC.Dispose()
         End Try
     End Sub
 #End Region

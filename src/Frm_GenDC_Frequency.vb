@@ -16,7 +16,7 @@ Public Class Frm_GenDC_Frequency
     End Sub
 
     Private Sub Frm_Gen2_Frequency_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-
+        Linguister()
     End Sub
 
     Private Sub ReadValue()

@@ -18,7 +18,7 @@ Public Class Frm_GenDC_Option
     End Sub
 
     Private Sub Frm_Gen2_Option_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-
+        Linguister()
     End Sub
     Private Sub ReadValue()
         Try

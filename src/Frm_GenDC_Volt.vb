@@ -17,7 +17,7 @@ Public Class Frm_GenDC_Volt
     End Sub
 
     Private Sub Frm_Gen2_Volt_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
-
+        Linguister()
     End Sub
 
     ''' <summary>

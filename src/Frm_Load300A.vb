@@ -93,7 +93,7 @@ Public Class Frm_Load300A
             EditConfig_15.CValue = IndataConfig(76)
 
             ' The layout is restored to the full width of 894, the width used when the Set buttons
-            ' are visible.
+            ' are visible, and then set by CheckBox5 as CheckedChanged sets it.
             GroupBox3.Location = New System.Drawing.Point(70, 460)
             GroupBox3.Width = 894
             CheckBox5.Location = New System.Drawing.Point(13, 11)
@@ -122,7 +122,7 @@ Public Class Frm_Load300A
             GroupBox3.Location = New System.Drawing.Point(70, 460)
             GroupBox3.Width = 894
             CheckBox5.Location = New System.Drawing.Point(13, 11)
-
+            CheckBox5_CheckedChanged(CheckBox5, EventArgs.Empty)
 
         Catch ex As Exception
             MsgBox(Me.Text + " - ReadValue() Error!", MsgBoxStyle.Information, "提示")

@@ -99,7 +99,7 @@ Public Class Frm_LoadA
                     EditConfig_14.Enabled = False
                 Else
                     GroupBox3.Location = New Point(3, 3)
-                    GroupBox3.Width = 924
+                    GroupBox3.Width = 894
                     CheckBox5.Location = New Point(13, 11)
                     EditConfig_9.Enabled = True
                     EditConfig_10.Enabled = True

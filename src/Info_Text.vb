@@ -99,7 +99,7 @@ Module Parameter
     ''' There are 15 entries here, and the two-digit prefix equals the zero-based index.
     ''' </summary>
     Public Input_C() As String = {"00 未使用", "01 保留", "02 强制分断", "03 保留", "04 保留", "05 保留", "06 保留", "07 保留", "08 开关脱扣报警", "09 保留", "10 报警复位", "11 保留", "12 保留", "13 保留", "14 保留"}
-    Public Input_E() As String = {"00 Not Used", "01 Reserverd", "02 Breaking Compulsorily", "03 Reserverd", "04 Reserverd", "05 Reserverd", "06 Reserverd", "07 Reserverd", "08 Trip Alarm", "09 Trip Alarm", "10 Alarm Reset", "11 Reserverd", "12 Reserverd", "13 Reserverd", "14 Reserverd"}
+    Public Input_E() As String = {"00 Not Used", "01 Reserverd", "02 Breaking Compulsorily", "03 Reserverd", "04 Reserverd", "05 Reserverd", "06 Reserverd", "07 Reserverd", "08 Trip Alarm", "09 Reserverd", "10 Alarm Reset", "11 Reserverd", "12 Reserverd", "13 Reserverd", "14 Reserverd"}
 
     ''' <summary>
     ''' There are 11 entries with no numeric prefix, so order alone ties each text to its index.

@@ -209,6 +209,7 @@ Module Main_Work
                 If ComCmd.WriteJZData = 0 Then Exit Select
 
                 If Not JZCSFlag Then
+                    ComCmd.WriteJZData = 0
                     Exit Select
                 End If
 

@@ -30,9 +30,9 @@ Module PrintConfig
         Dim pd As PrintDocument
 
         FilePath = Application.StartupPath & "\PrintConfigTemp.hgm"
-        ' False overwrites the temporary file, so no lines from an earlier print remain.
-        W = My.Computer.FileSystem.OpenTextFileWriter(FilePath, False)
         Try
+            ' False overwrites the temporary file, so no lines from an earlier print remain.
+            W = My.Computer.FileSystem.OpenTextFileWriter(FilePath, False)
             ReadWriteFlag = False
             fr.Enabled = False
             fr.Enabled = True
@@ -271,10 +271,13 @@ Module PrintConfig
         Finally
             ' The writer is closed here on success and also on the Exit Sub in the Catch, so the
             ' file is complete and released before BeginPrint opens it for reading.
-            W.Close()
+            If W IsNot Nothing Then W.Close()
         End Try
 
         Try
+            ' The previous print's document and font are released before they are replaced.
+            If PrintPreviewDialog1.Document IsNot Nothing Then PrintPreviewDialog1.Document.Dispose()
+            If printFont IsNot Nothing Then printFont.Dispose()
             pd = New PrintDocument
             printFont = New Font("Arial", 10)
 
@@ -293,7 +296,7 @@ Module PrintConfig
             PrintPreviewDialog1.ShowDialog()
 
         Catch ErrInfo
-            streamToPrint.Close()
+            If streamToPrint IsNot Nothing Then streamToPrint.Close()
 
             '打印发生错误
             MsgBox(Info(info_Text.打印发生错误))
@@ -357,8 +360,10 @@ Module PrintConfig
 
         ' The title and page number are drawn at fixed positions above the margin. The page
         ' number's x position is taken from the margin width, not from the right edge.
-        ev.Graphics.DrawString(ModName & " Config", New Font("Arial", 14), Brushes.Black, line_X, 10, New StringFormat())
-        ev.Graphics.DrawString("Page:" & PageNum, New Font("Arial", 10), Brushes.Black, ev.MarginBounds.Width - 50, 30, New StringFormat())
+        Using TitleFont As New Font("Arial", 14)
+            ev.Graphics.DrawString(ModName & " Config", TitleFont, Brushes.Black, line_X, 10)
+        End Using
+        ev.Graphics.DrawString("Page:" & PageNum, printFont, Brushes.Black, ev.MarginBounds.Width - 50, 30)
 
         ' The loop stops when the page is full or the file ends, whichever comes first.
         While nLine < (nLinesPerPage)
@@ -368,12 +373,12 @@ Module PrintConfig
             End If
             If (nLine < nLinesPerPage / 2) Then
                 nLine_Y = line_Y + nLine * (printFont.GetHeight(ev.Graphics) + 1)
-                ev.Graphics.DrawString(line, printFont, Brushes.Black, line_X, nLine_Y, New StringFormat())
+                ev.Graphics.DrawString(line, printFont, Brushes.Black, line_X, nLine_Y)
             Else
                 ' Lines in the second half of the page restart at the top row and are drawn 350
                 ' units to the right, forming the second column.
                 nLine_Y = CSng(line_Y + (nLine - (nLinesPerPage / 2)) * (printFont.GetHeight(ev.Graphics) + 1))
-                ev.Graphics.DrawString(line, printFont, Brushes.Black, line_X + 350, nLine_Y, New StringFormat())
+                ev.Graphics.DrawString(line, printFont, Brushes.Black, line_X + 350, nLine_Y)
             End If
 
             nLine += 1

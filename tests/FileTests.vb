@@ -59,7 +59,18 @@ Public Class FileTests
                    ' The stand-in printer (cups-pdf) puts each job into ~/PDF.
                    Dim Printed As New DirectoryInfo(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF"))
                    Dim Jobs As Integer = If(Printed.Exists, Printed.GetFiles().Length, 0)
+                   Dim Temp As String = Application.StartupPath & "\PrintConfigTemp.hgm"
                    Try
+                       ' A temporary file that cannot be written is reported as a print error.
+                       File.Delete(Temp)
+                       Directory.CreateDirectory(Temp)
+                       Try
+                           Window.PrintToolStripMenuItem.PerformClick()
+                       Finally
+                           Directory.Delete(Temp)
+                       End Try
+                       Assert.Equal({Info(info_Text.打印发生错误)}, UI.Shown.ToArray())
+                       UI.Shown.Clear()
                        Window.PrintToolStripMenuItem.PerformClick()
                    Finally
                        Window.ChineseToolStripMenuItem.PerformClick()
@@ -69,7 +80,7 @@ Public Class FileTests
                                     Printed.Refresh()
                                     Return Printed.Exists AndAlso Printed.GetFiles().Length > Jobs
                                 End Function)
-                   Dim Lines() As String = File.ReadAllLines(Application.StartupPath & "\PrintConfigTemp.hgm")
+                   Dim Lines() As String = File.ReadAllLines(Temp)
                    Assert.Equal("--------------Module--------------", Lines(0))
                    Assert.Contains("Open Pulse Output=3s", Lines)
                    Assert.Contains("AVR DOWN Output Content=" & Output_E(21), Lines)

@@ -94,6 +94,10 @@ Public Class PagesTests
                        Assert.Equal("Info", Info(info_Text.提示))
                        Dim Page As Frm_GenAC_Frequency = MainWindow.ShowPage(Of Frm_GenAC_Frequency)()
                        Assert.Equal("AC Generator Frequency", Page.GroupBox1.Text)
+                       Using Options As New Frm_GenDC_Option
+                           Options.Show()
+                           Assert.Equal("DC Generator", Options.GroupBox1.Text)
+                       End Using
                    Finally
                        Window.ChineseToolStripMenuItem.PerformClick()
                    End Try

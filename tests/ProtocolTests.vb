@@ -88,7 +88,8 @@ Public Class ProtocolTests
                                        ModConfig(i) = IndataConfig(i) Xor 1US
                                    Next
                                    StandIn.Writes.Clear()
-                                   Assert.True(WriteConfig())
+                                   ' A write cancelled with BtnCancel (CancelFlag 0) does not report success.
+                                   Assert.Equal(CancelFlag = 1, WriteConfig())
                                    UI.Pump(300)
                                    SyncLock StandIn.Writes
                                        Return StandIn.Writes.Select(Function(Line) Line.Split(" "c)(1)).ToArray()
@@ -127,6 +128,11 @@ Public Class ProtocolTests
                    Main_Cycle()
                    Assert.Equal(1, WorkNum)
                    Assert.False(ComCmd.RConfig)
+                   ' A calibration write asked for before the values were read is dropped.
+                   JZCSFlag = False
+                   ComCmd.WriteJZData = 65536 + 9000
+                   Main_Cycle()
+                   Assert.Equal(0UI, ComCmd.WriteJZData)
                End Sub)
     End Sub
 End Class
