@@ -12,14 +12,13 @@ Module Define
     Public RunTimeM As UInt16
 
     ''' <summary>
-    ''' WithEvents is needed so the Handles clause on Fr_Click can attach to this form.
+    ''' WithEvents is needed so the Handles clause on Fr_MouseEnter can attach to this form.
     ''' </summary>
     Public WithEvents fr As New Form
     ''' <summary>
-    ''' This handler runs on MouseEnter, not on a click as its name says. Moving the pointer over fr
-    ''' puts focus back on FrmMain.TreeView1.
+    ''' Moving the pointer over fr puts focus back on FrmMain.TreeView1.
     ''' </summary>
-    Public Sub Fr_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles fr.MouseEnter
+    Public Sub Fr_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles fr.MouseEnter
         FrmMain.TreeView1.Focus()
     End Sub
 

@@ -4,7 +4,7 @@ Public Class Frm_GenAC_Frequency
     ''' The same event both loads and saves: ReadWriteFlag True pulls values from IndataConfig,
     ''' False pushes this page's values back into it.
     ''' </summary>
-    Private Sub Frm_Gen2_Frequency_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
+    Private Sub Frm_GenAC_Frequency_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
         If ReadWriteFlag = True Then
             ReadValue()
         Else
@@ -16,13 +16,13 @@ Public Class Frm_GenAC_Frequency
     ''' Closing saves only when ComCmd.RConfig is False; otherwise edits made since the last write
     ''' are dropped.
     ''' </summary>
-    Private Sub Frm_Gen2_Frequency_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub Frm_GenAC_Frequency_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         If ComCmd.RConfig = False Then
             WriteValue()
         End If
     End Sub
 
-    Private Sub Frm_Gen2_Frequency_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub Frm_GenAC_Frequency_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Linguister()
         ReadValue()
     End Sub

@@ -13,7 +13,7 @@ Public Class Frm_GenAC_Volt
     ''' ReadWriteFlag decides the direction on both enable and disable: True reloads from the table,
     ''' False pushes to it.
     ''' </summary>
-    Private Sub Frm_Gen2_Volt_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
+    Private Sub Frm_GenAC_Volt_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
         If ReadWriteFlag = True Then 'true 为读   
             ReadValue()
         Else 'false 为写
@@ -24,7 +24,7 @@ Public Class Frm_GenAC_Volt
     ''' <summary>
     ''' Writes on close only while ComCmd.RConfig is False.
     ''' </summary>
-    Private Sub Frm_Gen2_Volt_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub Frm_GenAC_Volt_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         If ComCmd.RConfig = False Then 'false 为写
             WriteValue()
         End If
@@ -33,7 +33,7 @@ Public Class Frm_GenAC_Volt
 #End Region
     
     'load 
-    Private Sub Frm_Gen2_Volt_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Frm_GenAC_Volt_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Language must be set before ReadValue. Loading CheckBox2 can relabel EditConfig_5, and
         ' running Linguister afterwards would put back "Return".
         Linguister()

@@ -3,7 +3,7 @@ Public Class Frm_GenDC_Frequency
     ''' Define.ReadWriteFlag decides whether a change of Enabled loads values into the screen or
     ''' stores them.
     ''' </summary>
-    Private Sub Frm_Gen2_Frequency_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
+    Private Sub Frm_GenDC_Frequency_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
         If Define.ReadWriteFlag Then
             ReadValue()
         Else
@@ -11,11 +11,11 @@ Public Class Frm_GenDC_Frequency
         End If
     End Sub
 
-    Private Sub Frm_Gen2_Frequency_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub Frm_GenDC_Frequency_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
 
     End Sub
 
-    Private Sub Frm_Gen2_Frequency_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Frm_GenDC_Frequency_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Linguister()
     End Sub
 

@@ -4,7 +4,7 @@ Public Class Frm_GenDC_Option
     ''' Every change of Enabled, on or off, triggers this handler. ReadWriteFlag alone decides
     ''' whether values are read or written; the new Enabled state is not checked.
     ''' </summary>
-    Private Sub Frm_Gen2_Option_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
+    Private Sub Frm_GenDC_Option_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
         If ReadWriteFlag Then
             ReadValue()
         Else
@@ -12,12 +12,12 @@ Public Class Frm_GenDC_Option
         End If
     End Sub
 
-    Private Sub Frm_Gen2_Option_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) _
+    Private Sub Frm_GenDC_Option_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) _
         Handles MyBase.FormClosed
 
     End Sub
 
-    Private Sub Frm_Gen2_Option_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Frm_GenDC_Option_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Linguister()
     End Sub
     Private Sub ReadValue()

@@ -4,7 +4,7 @@ Public Class Frm_GenDC_Volt
     ''' Each change of Enabled moves data. When ReadWriteFlag is True the buffer is read into the
     ''' controls; otherwise the controls are written to the buffer.
     ''' </summary>
-    Private Sub Frm_Gen2_Volt_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.EnabledChanged
+    Private Sub Frm_GenDC_Volt_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.EnabledChanged
         If ReadWriteFlag = True Then
             ReadValue()
         Else
@@ -12,11 +12,11 @@ Public Class Frm_GenDC_Volt
         End If
     End Sub
 
-    Private Sub Frm_Gen2_Volt_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub Frm_GenDC_Volt_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
 
     End Sub
 
-    Private Sub Frm_Gen2_Volt_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub Frm_GenDC_Volt_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Linguister()
     End Sub
 

@@ -5,7 +5,7 @@ Public Class Frm_Load300A
     ''' Direction is set by ReadWriteFlag: True copies the shared table into the controls, False
     ''' copies the controls back into it.
     ''' </summary>
-    Private Sub Frm_Output_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
+    Private Sub Frm_Load300A_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
         If ReadWriteFlag = True Then
             ReadValue()
         Else
@@ -17,7 +17,7 @@ Public Class Frm_Load300A
     ''' The table is written on close only when ComCmd.RConfig is False. The timer is stopped and
     ''' Read1300 is cleared, undoing what Load set.
     ''' </summary>
-    Private Sub Frm_Output_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub Frm_Load300A_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         '窗体关闭时写入数据
         If ComCmd.RConfig = False Then
             WriteValue()
@@ -27,7 +27,7 @@ Public Class Frm_Load300A
         FrmMain.Read1300 = False
     End Sub
 
-    Private Sub Frm_Output_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Frm_Load300A_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Linguister ends by calling ReadValue, so the controls are filled here after their
         ' captions are set.
         Linguister()

@@ -4,7 +4,7 @@ Public Class Frm_LoadA
     ''' ReadWriteFlag decides whether enabling or disabling the form pulls values from the config or
     ''' pushes edits into it.
     ''' </summary>
-    Private Sub Frm_Output_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
+    Private Sub Frm_LoadA_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
         If ReadWriteFlag = True Then
             Call ReadValue()
         Else
@@ -12,7 +12,7 @@ Public Class Frm_LoadA
         End If
     End Sub
 
-    Private Sub Frm_Output_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub Frm_LoadA_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' Edits are copied back into the config on close unless RConfig is set.
         If ComCmd.RConfig = False Then
             Call WriteValue()
@@ -21,7 +21,7 @@ Public Class Frm_LoadA
         FrmMain.Read1300 = False
     End Sub
 
-    Private Sub Frm_Output_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Frm_LoadA_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Version must be set before Linguister, because Linguister ends in ReadValue and
         ' ReadValue branches on version.
         version = RealTimeData(57)

@@ -1,6 +1,6 @@
 Public Class Frm_LoadAS
 
-    Private Sub Frm_Output_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
+    Private Sub Frm_LoadAS_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
         ' Toggling Enabled is the sync trigger: with ReadWriteFlag True the registers are loaded
         ' into the editors, otherwise the editors are stored back.
         If (ReadWriteFlag = True) Then
@@ -9,13 +9,13 @@ Public Class Frm_LoadAS
             WriteValue()
         End If
     End Sub
-    Private Sub Frm_Output_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub Frm_LoadAS_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' No write-back on close while ComCmd.RConfig is True.
         If ComCmd.RConfig <> True Then
             WriteValue()
         End If
     End Sub
-    Private Sub Frm_Output_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Frm_LoadAS_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Linguister()
     End Sub
 

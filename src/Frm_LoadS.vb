@@ -4,7 +4,7 @@ Public Class Frm_LoadS
     ''' ReadWriteFlag picks the direction each time Enabled changes. True copies the table into the
     ''' controls, and False copies the controls back.
     ''' </summary>
-    Private Sub Frm_Load_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
+    Private Sub Frm_LoadS_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
         If ReadWriteFlag Then   '读
             Call ReadValue()
         Else
@@ -12,14 +12,14 @@ Public Class Frm_LoadS
         End If
     End Sub
 
-    Private Sub Frm_Load_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub Frm_LoadS_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' Values are written back on close only while ComCmd.RConfig is False.
         If ComCmd.RConfig = False Then
             Call WriteValue()
         End If
     End Sub
 
-    Private Sub Frm_Load_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub Frm_LoadS_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Call Linguister()
     End Sub
 

@@ -1,7 +1,7 @@
 Public Class Frm_Mains_Frequency
 
     '刷新
-    Private Sub Frm_Gen1_Frequency_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
+    Private Sub Frm_Mains_Frequency_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
         ' Each change of Enabled triggers either a read or a write, chosen by ReadWriteFlag.
         If ReadWriteFlag = True Then
             ReadValue()
@@ -10,13 +10,13 @@ Public Class Frm_Mains_Frequency
     End Sub
 
     '窗体关闭,同时发送数据
-    Private Sub Frm_Gen1_Frequency_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub Frm_Mains_Frequency_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' Values are written on close only when ComCmd.RConfig is not set.
         If Not ComCmd.RConfig Then WriteValue()
     End Sub
 
     '窗体加载
-    Private Sub Frm_Gen1_Frequency_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Frm_Mains_Frequency_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Call Linguister()
         ReadValue()
     End Sub

@@ -8,7 +8,7 @@ Public Class Frm_Mains_Volt
     ''' The direction depends on Define.ReadWriteFlag. When it is set, the fields are reloaded;
     ''' otherwise the current fields are written.
     ''' </summary>
-    Private Sub Frm_Gen1_Volt_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
+    Private Sub Frm_Mains_Volt_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
         If Define.ReadWriteFlag Then
             ReadValue()
         Else
@@ -18,12 +18,12 @@ Public Class Frm_Mains_Volt
     ''' <summary>
     ''' The fields are written on close unless Define.ComCmd.RConfig is set.
     ''' </summary>
-    Private Sub Frm_Gen1_Volt_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub Frm_Mains_Volt_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         If Not Define.ComCmd.RConfig Then
             WriteValue()
         End If
     End Sub
-    Private Sub Frm_Gen1_Volt_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Frm_Mains_Volt_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Linguister()
         ReadValue()
     End Sub
