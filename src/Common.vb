@@ -242,43 +242,43 @@ Err:    MsgBox(Err.Description, MsgBoxStyle.Exclamation)
         ' Blocks fill Data1 in the same index order WriteConfig maps back to addresses: 0 ← 1400,
         ' 1–24 ← 1000, 25 ← 1100, 47 ← 1300, 79 ← 1200, 84 ← 1500. Data1 must hold at least 94
         ' entries, or CopyTo throws.
-        If ReadWriteData(ModAddr, 3, &H578, 1) = True Then
+        If ReadWriteData(ModAddr, 3, Addr_Timers, Config_Timers.总数) = True Then
             If WriteConfigNow Then
                 FrmMain.StateToolStripProgressBar.Value = 5
             Else
                 FrmMain.StateToolStripProgressBar.Value = 15
             End If
-            InData.CopyTo(Data1, 0)
+            InData.CopyTo(Data1, PY_Timers)
         Else
             FrmMain.StateToolStripProgressBar.Visible = False
             FrmMain.StateToolStripProgressBar.Value = 0
             FrmMain.BtnCancel.Visible = False
             Exit Function
         End If
-        If ReadWriteData(ModAddr, 3, 1000, 24) = True Then
+        If ReadWriteData(ModAddr, 3, Addr_GenAC, Config_GenAC.总数) = True Then
             If WriteConfigNow Then
                 FrmMain.StateToolStripProgressBar.Value = 10
             Else
                 FrmMain.StateToolStripProgressBar.Value = 30
             End If
-            InData.CopyTo(Data1, 1)
+            InData.CopyTo(Data1, PY_GenAC)
         Else
             FrmMain.StateToolStripProgressBar.Visible = False
             FrmMain.BtnCancel.Visible = False
             FrmMain.StateToolStripProgressBar.Value = 0
             Exit Function
         End If
-        ' For HLS300, a RealTimeData(57) of 20 or more selects the longer blocks at 1100 and 1300
+        ' For HLS300, a 控制器软件版本 of 20 or more selects the longer blocks at 1100 and 1300
         ' and adds the 1500 block. Entries not read keep their previous values in Data1.
         If ModelType = Model.HLS300 Then
-            If RealTimeData(57) >= 20 Then
-                If ReadWriteData(ModAddr, 3, 1100, 22) = True Then
+            If RealTimeData(Monitor.控制器软件版本) >= 20 Then
+                If ReadWriteData(ModAddr, 3, Addr_LOAD, Config_LOAD.总数) = True Then
                     If WriteConfigNow Then
                         FrmMain.StateToolStripProgressBar.Value = 15
                     Else
                         FrmMain.StateToolStripProgressBar.Value = 50
                     End If
-                    InData.CopyTo(Data1, 25)
+                    InData.CopyTo(Data1, PY_LOAD)
                 Else
                     FrmMain.StateToolStripProgressBar.Visible = False
                     FrmMain.BtnCancel.Visible = False
@@ -286,13 +286,13 @@ Err:    MsgBox(Err.Description, MsgBoxStyle.Exclamation)
                     Exit Function
                 End If
             Else
-                If ReadWriteData(ModAddr, 3, 1100, 8) = True Then
+                If ReadWriteData(ModAddr, 3, Addr_LOAD, 8) = True Then
                     If WriteConfigNow Then
                         FrmMain.StateToolStripProgressBar.Value = 15
                     Else
                         FrmMain.StateToolStripProgressBar.Value = 50
                     End If
-                    InData.CopyTo(Data1, 25)
+                    InData.CopyTo(Data1, PY_LOAD)
                 Else
                     FrmMain.StateToolStripProgressBar.Visible = False
                     FrmMain.BtnCancel.Visible = False
@@ -301,13 +301,13 @@ Err:    MsgBox(Err.Description, MsgBoxStyle.Exclamation)
                 End If
             End If
         ElseIf ModelType = Model.HLS300A Then
-            If ReadWriteData(ModAddr, 3, 1100, 22) = True Then
+            If ReadWriteData(ModAddr, 3, Addr_LOAD, Config_LOAD.总数) = True Then
                 If WriteConfigNow Then
                     FrmMain.StateToolStripProgressBar.Value = 15
                 Else
                     FrmMain.StateToolStripProgressBar.Value = 50
                 End If
-                InData.CopyTo(Data1, 25)
+                InData.CopyTo(Data1, PY_LOAD)
             Else
                 FrmMain.StateToolStripProgressBar.Visible = False
                 FrmMain.BtnCancel.Visible = False
@@ -315,13 +315,13 @@ Err:    MsgBox(Err.Description, MsgBoxStyle.Exclamation)
                 Exit Function
             End If
         Else
-            If ReadWriteData(ModAddr, 3, 1100, 8) = True Then
+            If ReadWriteData(ModAddr, 3, Addr_LOAD, 8) = True Then
                 If WriteConfigNow Then
                     FrmMain.StateToolStripProgressBar.Value = 15
                 Else
                     FrmMain.StateToolStripProgressBar.Value = 50
                 End If
-                InData.CopyTo(Data1, 25)
+                InData.CopyTo(Data1, PY_LOAD)
             Else
                 FrmMain.StateToolStripProgressBar.Visible = False
                 FrmMain.BtnCancel.Visible = False
@@ -330,13 +330,13 @@ Err:    MsgBox(Err.Description, MsgBoxStyle.Exclamation)
             End If
         End If
 
-        If ReadWriteData(ModAddr, 3, &H4B0, 5) = True Then
+        If ReadWriteData(ModAddr, 3, Addr_Module, Config_Module.总数) = True Then
             If WriteConfigNow Then
                 FrmMain.StateToolStripProgressBar.Value = 20
             Else
                 FrmMain.StateToolStripProgressBar.Value = 65
             End If
-            InData.CopyTo(Data1, 79)
+            InData.CopyTo(Data1, PY_Module)
         Else
             FrmMain.StateToolStripProgressBar.Visible = False
             FrmMain.BtnCancel.Visible = False
@@ -344,14 +344,14 @@ Err:    MsgBox(Err.Description, MsgBoxStyle.Exclamation)
             Exit Function
         End If
         If ModelType = Model.HLS300 Then
-            If RealTimeData(57) >= 20 Then
-                If ReadWriteData(ModAddr, 3, 1300, 32) = True Then
+            If RealTimeData(Monitor.控制器软件版本) >= 20 Then
+                If ReadWriteData(ModAddr, 3, Addr_LoadAllocate, Config_LoadAllocate.总数) = True Then
                     If WriteConfigNow Then
                         FrmMain.StateToolStripProgressBar.Value = 25
                     Else
                         FrmMain.StateToolStripProgressBar.Value = 75
                     End If
-                    InData.CopyTo(Data1, 47)
+                    InData.CopyTo(Data1, PY_LOADALLOCATE)
                 Else
                     FrmMain.StateToolStripProgressBar.Visible = False
                     FrmMain.BtnCancel.Visible = False
@@ -359,13 +359,13 @@ Err:    MsgBox(Err.Description, MsgBoxStyle.Exclamation)
                     Exit Function
                 End If
             Else
-                If ReadWriteData(ModAddr, 3, 1300, 7) = True Then
+                If ReadWriteData(ModAddr, 3, Addr_LoadAllocate, 7) = True Then
                     If WriteConfigNow Then
                         FrmMain.StateToolStripProgressBar.Value = 25
                     Else
                         FrmMain.StateToolStripProgressBar.Value = 75
                     End If
-                    InData.CopyTo(Data1, 47)
+                    InData.CopyTo(Data1, PY_LOADALLOCATE)
                 Else
                     FrmMain.StateToolStripProgressBar.Visible = False
                     FrmMain.BtnCancel.Visible = False
@@ -374,13 +374,13 @@ Err:    MsgBox(Err.Description, MsgBoxStyle.Exclamation)
                 End If
             End If
         ElseIf ModelType = Model.HLS300A Then
-            If ReadWriteData(ModAddr, 3, 1300, 32) = True Then
+            If ReadWriteData(ModAddr, 3, Addr_LoadAllocate, Config_LoadAllocate.总数) = True Then
                 If WriteConfigNow Then
                     FrmMain.StateToolStripProgressBar.Value = 25
                 Else
                     FrmMain.StateToolStripProgressBar.Value = 75
                 End If
-                InData.CopyTo(Data1, 47)
+                InData.CopyTo(Data1, PY_LOADALLOCATE)
             Else
                 FrmMain.StateToolStripProgressBar.Visible = False
                 FrmMain.BtnCancel.Visible = False
@@ -388,13 +388,13 @@ Err:    MsgBox(Err.Description, MsgBoxStyle.Exclamation)
                 Exit Function
             End If
         Else
-            If ReadWriteData(ModAddr, 3, 1300, 9) = True Then
+            If ReadWriteData(ModAddr, 3, Addr_LoadAllocate, 9) = True Then
                 If WriteConfigNow Then
                     FrmMain.StateToolStripProgressBar.Value = 25
                 Else
                     FrmMain.StateToolStripProgressBar.Value = 75
                 End If
-                InData.CopyTo(Data1, 47)
+                InData.CopyTo(Data1, PY_LOADALLOCATE)
             Else
                 FrmMain.StateToolStripProgressBar.Visible = False
                 FrmMain.BtnCancel.Visible = False
@@ -403,14 +403,14 @@ Err:    MsgBox(Err.Description, MsgBoxStyle.Exclamation)
             End If
         End If
         If ModelType = Model.HLS300 Then
-            If RealTimeData(57) >= 20 Then
-                If ReadWriteData(ModAddr, 3, 1500, 10) = True Then
+            If RealTimeData(Monitor.控制器软件版本) >= 20 Then
+                If ReadWriteData(ModAddr, 3, Addr_OutPut, Config_Output.总数) = True Then
                     If WriteConfigNow Then
                         FrmMain.StateToolStripProgressBar.Value = 28
                     Else
                         FrmMain.StateToolStripProgressBar.Value = 85
                     End If
-                    InData.CopyTo(Data1, 84)
+                    InData.CopyTo(Data1, PY_Output)
                 Else
                     FrmMain.StateToolStripProgressBar.Visible = False
                     FrmMain.BtnCancel.Visible = False
@@ -419,13 +419,13 @@ Err:    MsgBox(Err.Description, MsgBoxStyle.Exclamation)
                 End If
             End If
         ElseIf ModelType = Model.HLS300A Then
-            If ReadWriteData(ModAddr, 3, 1500, 10) = True Then
+            If ReadWriteData(ModAddr, 3, Addr_OutPut, Config_Output.总数) = True Then
                 If WriteConfigNow Then
                     FrmMain.StateToolStripProgressBar.Value = 28
                 Else
                     FrmMain.StateToolStripProgressBar.Value = 85
                 End If
-                InData.CopyTo(Data1, 84)
+                InData.CopyTo(Data1, PY_Output)
             Else
                 FrmMain.StateToolStripProgressBar.Visible = False
                 FrmMain.BtnCancel.Visible = False
@@ -457,27 +457,27 @@ Err:    MsgBox(Err.Description, MsgBoxStyle.Exclamation)
         If Com_Hold = True Then Exit Function  '串口忙
 
 RetryNum:
-        ' Index to register mapping, the inverse of ReadModConfig. For example, i = 30 → 0x44C + 5
-        ' = 1105, and i = 80 → 0x4B0 + 1 = 1201.
+        ' Index to register mapping, the inverse of ReadModConfig. For example, i = 30 → Addr_LOAD +
+        ' 5 = 1105, and i = 80 → Addr_Module + 1 = 1201.
         For i = 0 To IndataConfig.GetLongLength(0) - 1
-            If i < 1 Then
-                TmpAddr = &H578 + i
-            ElseIf i < 25 Then
-                TmpAddr = &H3E8 + i - 1
-            ElseIf i < 47 Then
-                TmpAddr = &H44C + i - 25
-            ElseIf i < 79 Then
-                TmpAddr = &H514 + i - 47
-            ElseIf i < 84 Then
-                TmpAddr = &H4B0 + i - 79
-            ElseIf i < 94 Then
-                TmpAddr = &H5DC + i - 84
+            If i < PY_GenAC Then
+                TmpAddr = Addr_Timers + i
+            ElseIf i < PY_LOAD Then
+                TmpAddr = Addr_GenAC + i - PY_GenAC
+            ElseIf i < PY_LOADALLOCATE Then
+                TmpAddr = Addr_LOAD + i - PY_LOAD
+            ElseIf i < PY_Module Then
+                TmpAddr = Addr_LoadAllocate + i - PY_LOADALLOCATE
+            ElseIf i < PY_Output Then
+                TmpAddr = Addr_Module + i - PY_Module
+            ElseIf i < PY_Total Then
+                TmpAddr = Addr_OutPut + i - PY_Output
             End If
             ' Only entries that differ from ModConfig are written, and only while CancelFlag is 1.
             ' Once it is 0, the rest of the loop writes nothing but still advances the bar.
             If ModConfig(i) <> IndataConfig(i) And CancelFlag = 1 Then
                 If ModelType = Model.HLS300 Then
-                    If RealTimeData(57) >= 20 Then
+                    If RealTimeData(Monitor.控制器软件版本) >= 20 Then
                         ' Single-register writes use function 6 and slave address 0, not ModAddr.
                         If (ReadWriteData(0, 6, TmpAddr, IndataConfig(i)) = False) Then
                             If MsgBox(Info(info_Text.写入数据失败), vbExclamation + vbRetryCancel) = MsgBoxResult.Retry Then

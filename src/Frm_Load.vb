@@ -26,7 +26,7 @@ Public Class Frm_Load
 
         ' The model must be stored before Linguister runs, because Linguister calls ReadValue,
         ' which checks the model.
-        version = RealTimeData(57) '机型对象
+        version = RealTimeData(Monitor.控制器软件版本) '机型对象
         Linguister()
 
         ' After a communication error the groups keep their designer visibility, which is visible.

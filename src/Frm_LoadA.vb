@@ -24,7 +24,7 @@ Public Class Frm_LoadA
     Private Sub Frm_LoadA_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Version must be set before Linguister, because Linguister ends in ReadValue and
         ' ReadValue branches on version.
-        version = RealTimeData(57)
+        version = RealTimeData(Monitor.控制器软件版本)
         Call Linguister()
         ' On a comms error both groups keep their designer visibility, and ReadValue and
         ' WriteValue treat the data as version 20 or later.

@@ -2,11 +2,11 @@ Module Main_Work
     Public Sub Works()
         ' ReDim sizes by upper bound, giving 94 config slots (0–93), 9 bit values, 87 status
         ' values and 16 calibration values. Any earlier contents are discarded.
-        ReDim IndataConfig(93)
-        ReDim ModConfig(93)
+        ReDim IndataConfig(PY_Total - 1)
+        ReDim ModConfig(PY_Total - 1)
         ReDim BitData(8)
-        ReDim RealTimeData(86)
-        ReDim JZCSData(15)
+        ReDim RealTimeData(Monitor.总数 - 1)
+        ReDim JZCSData(CompanyJZ.总数 - 1)
         Initvalue.IndataConfig_Init()
         ' Both working copies start from the defaults. CopyTo throws if InitConfig holds more than
         ' 94 values.
@@ -46,7 +46,7 @@ Module Main_Work
                     InData.CopyTo(BitData, 0)
                 End If
 
-                If Not ReadWriteData(ModAddr, 3, 9, 87, 0) Then
+                If Not ReadWriteData(ModAddr, 3, Addr_Monitor, Monitor.总数, 0) Then
                     WorkNum = 0
                     Exit Select
                 Else
@@ -64,9 +64,9 @@ Module Main_Work
                 FrmMain.getModel()  'RealTimeData[57]=气象预警版本
                 ' A failed read of the block at 1300 does not restart the cycle, and the previous
                 ' values in IndataConfig stay. For HLS300 this block is read only when
-                ' RealTimeData(57) is 20 or more.
-                If FrmMain.Read1300 And RealTimeData(57) >= 20 And ModelType = Model.HLS300 Then
-                    If ReadWriteData(ModAddr, 3, 1300, 32, 0) Then
+                ' RealTimeData(Monitor.控制器软件版本) is 20 or more.
+                If FrmMain.Read1300 And RealTimeData(Monitor.控制器软件版本) >= 20 And ModelType = Model.HLS300 Then
+                    If ReadWriteData(ModAddr, 3, Addr_LoadAllocate, Config_LoadAllocate.总数, 0) Then
                         IndataConfig(75) = InData(28)
                         IndataConfig(58) = InData(11)
                         IndataConfig(59) = InData(12)
@@ -76,7 +76,7 @@ Module Main_Work
                         IndataConfig(63) = InData(16)
                     End If
                 ElseIf FrmMain.Read1300 And ModelType = Model.HLS300A Then '需要读1300 HLS300-A
-                    If ReadWriteData(ModAddr, 3, 1300, 32, 0) Then
+                    If ReadWriteData(ModAddr, 3, Addr_LoadAllocate, Config_LoadAllocate.总数, 0) Then
                         IndataConfig(75) = InData(28)
                         IndataConfig(76) = InData(29)
                         IndataConfig(58) = InData(11)
@@ -96,7 +96,7 @@ Module Main_Work
 
                 ' And does not short-circuit, so the 10-value read at 1500 is sent for every
                 ' model. Only HLS300A stores it, into the odd slots 85–93.
-                If ModelType = Model.HLS300A And ReadWriteData(ModAddr, 3, 1500, 10, 0) Then
+                If ModelType = Model.HLS300A And ReadWriteData(ModAddr, 3, Addr_OutPut, Config_Output.总数, 0) Then
 
                     IndataConfig(85) = InData(1)
                     IndataConfig(87) = InData(3)
@@ -119,7 +119,7 @@ Module Main_Work
 
                 ' These default changes apply only to later uses of InitConfig, because
                 ' IndataConfig was already read from the module above.
-                If RealTimeData(57) < 20 And ModelType = Model.HLS300 Then
+                If RealTimeData(Monitor.控制器软件版本) < 20 And ModelType = Model.HLS300 Then
                     InitConfig(33) = 20
                     InitConfig(34) = 3
                     InitConfig(35) = 80
@@ -178,11 +178,11 @@ Module Main_Work
             Case 5
                 If Not ComCmd.ReadJZData Then Exit Select
 
-                If Not ReadWriteData(ModAddr, 3, 9000, 16, 0) Then
+                If Not ReadWriteData(ModAddr, 3, Addr_CompanyJZ, CompanyJZ.总数, 0) Then
                     WorkNum = 0
                     Exit Select
                 Else
-                    For i As Integer = 0 To 15
+                    For i As Integer = 0 To CompanyJZ.总数 - 1
                         JZCSData(i) = InData(i)
                     Next
                     ' Step 6 writes calibration values only after this flag shows they were read.
