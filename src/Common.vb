@@ -1,5 +1,4 @@
 Option Explicit On
-Imports System.Xml
 
 Module Common
 #Region "声明 变量"
@@ -11,7 +10,6 @@ Module Common
     '时间: 2013-01-18
     Public Sub SysInit()
         Dim ProName As String
-        Dim DocNode As XmlNode
         ' The count includes this process, so more than one means another copy is already running.
         ProName = Process.GetCurrentProcess.ProcessName
         Dim N As Integer = Process.GetProcessesByName(ProName).Length
@@ -19,8 +17,6 @@ Module Common
             MsgBox(Info(info_Text.应用程序已打开))
             FrmMain.Close()
         End If
-        ProName = Nothing
-        N = Nothing
 
         Dim i As Int16 = 0
         With FrmMain.ModAddrToolStripComboBox
@@ -32,7 +28,6 @@ Module Common
             .EndUpdate()
         End With
         Try
-            Dim doc As New XmlDocument
             ':ver 2.1.1.5
             ModAddr = My.Settings.ModAddr
             LanguageSoft = My.Settings.Language
@@ -60,11 +55,11 @@ Module Common
     '时间: 2013-01-18
     Public Sub SaveConfig()
         Try
-            ' Any exception, including an overflow in the Byte conversions, leaves the settings
+            ' Any exception, including an overflow in the Byte conversion, leaves the settings
             ' unsaved without notice.
-            My.Settings.ModAddr = CType(ModAddr, Byte)
+            My.Settings.ModAddr = ModAddr
             My.Settings.Language = CType(LanguageSoft, Byte)
-            My.Settings.ComPort = CType(ComPort, String)
+            My.Settings.ComPort = ComPort
             My.Settings.Save()
         Catch ex As Exception
             Exit Sub
@@ -76,7 +71,7 @@ Module Common
     '时间: 2013-01-18
     Public Function SaveFile(ByVal FileName As String) As Boolean
         Dim Data As String, TmpData As String
-        Dim i1 As Integer, FileNum As Integer = 0
+        Dim FileNum As Integer = 0
         SaveFile = False
         ' The name needs at least 5 characters and must end in ".hgm", in any case. Otherwise
         ' nothing is written and False is returned.
@@ -593,7 +588,7 @@ RetryNum:
     Public Function ReadWriteData(ByVal Addr As Byte, ByVal FunNum As Byte, ByVal StartAddr As UInt16, ByVal DataLeng As UInt16, Optional ByVal ByteNum As UInt16 = 0) As Boolean
         Dim Data1() As Byte
         Dim ReadL As UInt16
-        Dim k As UInt16, k1 As UInt16, ii As UInt16
+        Dim k As UInt16, k1 As UInt16
         Dim AddrNum As UInt16 = 0
         Dim LLL As UInt16 = 0
         Dim RetryNum As Byte = 3, PerRead As Byte = 3
@@ -854,8 +849,8 @@ Err:
         End If
     End Function
     Public Function Cint16(ByVal Data As UInt16) As Int16
-        If Data >= 32768 << 0 Then
-            Cint16 = (Data - (65536 << 0))
+        If Data >= 32768 Then
+            Cint16 = (Data - 65536)
         Else
             Cint16 = Data
         End If
@@ -887,7 +882,7 @@ Err:
     '说明: Shr16 比较 D<16
     Public Function BitState(ByVal Data As UInt16, ByVal D As UInt16) As Boolean
         ' D is masked to 0–15, so 17 tests bit 1. For example, Data = 5 and D = 2 → True.
-        BitState = IIf(Data >> (D Mod 16I And 15I) And 1I, True, False)
+        BitState = IIf(Data >> (D Mod 16 And 15) And 1, True, False)
     End Function
 #End Region
 #Region "设置LED St1=66,ST1.0 "

@@ -377,7 +377,7 @@ Module PrintConfig
             Else
                 ' Lines in the second half of the page restart at the top row and are drawn 350
                 ' units to the right, forming the second column.
-                nLine_Y = CSng(line_Y + (nLine - (nLinesPerPage / 2)) * (printFont.GetHeight(ev.Graphics) + 1))
+                nLine_Y = line_Y + (nLine - (nLinesPerPage / 2)) * (printFont.GetHeight(ev.Graphics) + 1)
                 ev.Graphics.DrawString(line, printFont, Brushes.Black, line_X + 350, nLine_Y)
             End If
 
