@@ -590,7 +590,7 @@ RetryNum:
         Dim ReadL As UInt16
         Dim k As UInt16, k1 As UInt16
         Dim AddrNum As UInt16 = 0
-        Dim LLL As UInt16 = 0
+        Dim Offset As UInt16 = 0
         Dim RetryNum As Byte = 3, PerRead As Byte = 3
         ReadWriteData = False
         On Error GoTo Err
@@ -673,8 +673,8 @@ RetryNum:
                 ReDim Data1(7)
                 Data1(0) = Addr
                 Data1(1) = FunNum
-                Data1(2) = (StartAddr + LLL) >> 8
-                Data1(3) = (StartAddr + LLL) And &HFF
+                Data1(2) = (StartAddr + Offset) >> 8
+                Data1(3) = (StartAddr + Offset) And &HFF
                 Data1(4) = k1 >> 8
                 Data1(5) = k1 And &HFF
                 ' Modbus CRC-16 with start value FFFF. CRCH and CRCL are shared module state that
@@ -741,14 +741,14 @@ RetryNum:
                     Calc_CRC(Data1(k))
                     System.Windows.Forms.Application.DoEvents()
                 Next
-                ' Data bytes are combined big-endian into words at offset LLL. For example, 01 2C
+                ' Data bytes are combined big-endian into words from Offset on. For example, 01 2C
                 ' becomes 300. InData is resized before the CRC test.
                 If AddrNum > 1 Then
-                    ReDim Preserve InData(AddrNum / 2 - 1 + LLL)
+                    ReDim Preserve InData(AddrNum / 2 - 1 + Offset)
                     If (Data1(ByteNum - 2) = CRCL) And (Data1(ByteNum - 1) = CRCH) Then
                         For k = 0 To AddrNum - 1 Step 2
-                            InData(k / 2 + LLL) = Data1(k + PerRead) '数据更新
-                            InData(k / 2 + LLL) = CType(InData(k / 2 + LLL) << 8, UInt16) + Data1(k + PerRead + 1)
+                            InData(k / 2 + Offset) = Data1(k + PerRead) '数据更新
+                            InData(k / 2 + Offset) = CType(InData(k / 2 + Offset) << 8, UInt16) + Data1(k + PerRead + 1)
                         Next
                         ReadWriteData = True
                     End If
@@ -773,12 +773,12 @@ RetryNum:
                     Exit Do
                 End If
             Loop
-            ' Larger function-3 requests continue here. LLL advances both the start register and
+            ' Larger function-3 requests continue here. Offset advances both the start register and
             ' the InData offset by one frame's length, ReadL.
             If (DataLeng <= ReadL) Or (FunNum = 1) Or (FunNum = 5) Or (FunNum = 6) Then
                 Exit Do
             Else
-                LLL = LLL + ReadL
+                Offset = Offset + ReadL
                 DataLeng = DataLeng - ReadL
                 ByteNum = 0
             End If

@@ -21,7 +21,7 @@ Public Class LanguageHelper
 
             Dim resources As ComponentResourceManager = New ComponentResourceManager(frm.GetType)
             resources.ApplyResources(frm, "$this")
-            ApplyResouce(frm, resources)
+            ApplyResource(frm, resources)
 
             Return True
         Catch ex As Exception
@@ -30,30 +30,30 @@ Public Class LanguageHelper
     End Function
 
 
-    Private Shared Sub ApplyResouce(ByVal control As Control, ByVal res As ComponentResourceManager)
+    Private Shared Sub ApplyResource(ByVal control As Control, ByVal res As ComponentResourceManager)
 
         For Each comp As Control In control.Controls
             res.ApplyResources(comp, comp.Name)
-            ApplyResouce(comp, res)
+            ApplyResource(comp, res)
 
             ' ToolStrip items are not in Controls, so menu and status strips need their own walk
             ' over Items.
             If comp.GetType Is GetType(ToolStrip) Or comp.GetType.IsSubclassOf(GetType(ToolStrip)) Then
-                ApplyResouce(CType(comp, ToolStrip), res)
+                ApplyResource(CType(comp, ToolStrip), res)
             End If
         Next comp
     End Sub
 
 
-    Private Shared Sub ApplyResouce(ByVal toolstrip As ToolStrip, ByVal resources As ComponentResourceManager)
+    Private Shared Sub ApplyResource(ByVal toolstrip As ToolStrip, ByVal resources As ComponentResourceManager)
         If toolstrip.Items.Count > 0 Then
             For Each item As ToolStripItem In toolstrip.Items
-                ApplyResouce(item, resources)
+                ApplyResource(item, resources)
             Next
         End If
     End Sub
 
-    Private Shared Sub ApplyResouce(ByVal item As ToolStripItem, ByVal resources As ComponentResourceManager)
+    Private Shared Sub ApplyResource(ByVal item As ToolStripItem, ByVal resources As ComponentResourceManager)
 
         resources.ApplyResources(item, item.Name)
 
@@ -62,7 +62,7 @@ Public Class LanguageHelper
             Dim dropdownitem As ToolStripDropDownItem = CType(item, ToolStripDropDownItem)
             If dropdownitem.DropDownItems.Count > 0 Then
                 For Each toolstripitem As ToolStripItem In dropdownitem.DropDownItems
-                    ApplyResouce(toolstripitem, resources)
+                    ApplyResource(toolstripitem, resources)
                 Next toolstripitem
             End If
         End If
