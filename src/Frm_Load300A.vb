@@ -365,47 +365,47 @@ Public Class Frm_Load300A
         ReDim JZDataBuf(0)
         ' CInt sends the unscaled integer, the same number WriteValue stores.
         JZDataBuf(0) = CInt(EditConfig_9.CValue)
-        ' The address is 1299 plus an offset: 1311 here. The speed values use offsets 12 to 17 and
-        ' 29, and the voltage values use 18 to 23 and 30.
-        ComCmd.WriteJZDataConfig = 1299 + 12
+        ' The speed values go to registers 1311 to 1316 and 1328, and the voltage values to 1317
+        ' to 1322 and 1329.
+        ComCmd.WriteJZDataConfig = 1311
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         ReDim JZDataBuf(0)
         JZDataBuf(0) = CInt(EditConfig_10.CValue)
-        ComCmd.WriteJZDataConfig = 1299 + 13
+        ComCmd.WriteJZDataConfig = 1312
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         ReDim JZDataBuf(0)
         JZDataBuf(0) = CInt(EditConfig_11.CValue)
-        ComCmd.WriteJZDataConfig = 1299 + 14
+        ComCmd.WriteJZDataConfig = 1313
     End Sub
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         ReDim JZDataBuf(0)
         JZDataBuf(0) = CInt(EditConfig_12.CValue)
-        ComCmd.WriteJZDataConfig = 1299 + 15
+        ComCmd.WriteJZDataConfig = 1314
     End Sub
 
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
         ReDim JZDataBuf(0)
         JZDataBuf(0) = CInt(EditConfig_13.CValue)
-        ComCmd.WriteJZDataConfig = 1299 + 16
+        ComCmd.WriteJZDataConfig = 1315
     End Sub
 
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
         ReDim JZDataBuf(0)
         JZDataBuf(0) = CInt(EditConfig_14.CValue)
-        ComCmd.WriteJZDataConfig = 1299 + 17
+        ComCmd.WriteJZDataConfig = 1316
     End Sub
 
     Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
         ReDim JZDataBuf(0)
         JZDataBuf(0) = CInt(EditConfig_8.CValue)
-        ' The frequency gain is the seventh speed value and uses offset 29 rather than 18, which
+        ' The frequency gain is the seventh speed value and goes to 1328 rather than 1317, which
         ' belongs to Button14.
-        ComCmd.WriteJZDataConfig = 1299 + 29
+        ComCmd.WriteJZDataConfig = 1328
     End Sub
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
@@ -451,51 +451,51 @@ Public Class Frm_Load300A
     End Sub
 
     ''' <summary>
-    ''' The voltage buttons are numbered in reverse: Button14 sends EditConfig_21 at offset 18, and
-    ''' Button9 sends EditConfig_16 at offset 23.
+    ''' The voltage buttons are numbered in reverse: Button14 sends EditConfig_21 to 1317, and
+    ''' Button9 sends EditConfig_16 to 1322.
     ''' </summary>
     Private Sub Button14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button14.Click
         ReDim JZDataBuf(0)
         JZDataBuf(0) = CInt(EditConfig_21.CValue)
-        ComCmd.WriteJZDataConfig = 1299 + 18
+        ComCmd.WriteJZDataConfig = 1317
     End Sub
 
     Private Sub Button13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button13.Click
         ReDim JZDataBuf(0)
         JZDataBuf(0) = CInt(EditConfig_20.CValue)
-        ComCmd.WriteJZDataConfig = 1299 + 19
+        ComCmd.WriteJZDataConfig = 1318
     End Sub
 
     Private Sub Button12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button12.Click
         ReDim JZDataBuf(0)
         JZDataBuf(0) = CInt(EditConfig_19.CValue)
-        ComCmd.WriteJZDataConfig = 1299 + 20
+        ComCmd.WriteJZDataConfig = 1319
     End Sub
 
     Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button11.Click
         ReDim JZDataBuf(0)
         JZDataBuf(0) = CInt(EditConfig_18.CValue)
-        ComCmd.WriteJZDataConfig = 1299 + 21
+        ComCmd.WriteJZDataConfig = 1320
     End Sub
 
     Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button10.Click
         ReDim JZDataBuf(0)
         JZDataBuf(0) = CInt(EditConfig_17.CValue)
-        ComCmd.WriteJZDataConfig = 1299 + 22
+        ComCmd.WriteJZDataConfig = 1321
     End Sub
 
     Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
         ReDim JZDataBuf(0)
         JZDataBuf(0) = CInt(EditConfig_16.CValue)
-        ComCmd.WriteJZDataConfig = 1299 + 23
+        ComCmd.WriteJZDataConfig = 1322
     End Sub
 
     '下发调压增益
     Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
         ReDim JZDataBuf(0)
         JZDataBuf(0) = CInt(EditConfig_15.CValue)
-        ' The voltage gain uses offset 30, after the speed gain's 29.
-        ComCmd.WriteJZDataConfig = 1299 + 30
+        ' The voltage gain goes to 1329, after the speed gain's 1328.
+        ComCmd.WriteJZDataConfig = 1329
     End Sub
 
  
